@@ -19,7 +19,6 @@ Public Class MainFormTests
     Private Shared Function ClickThrough(click As Action, ParamArray steps As Action(Of Form)()) As Integer
         Dim seen As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
         Dim before As Integer = seen.Count
-        Dim handled As Integer = 0
         Dim failure As Exception = Nothing
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick, Sub()
@@ -27,9 +26,9 @@ Public Class MainFormTests
                                        If window Is Nothing Then Return
                                        seen.Add(window)
                                        Try
-                                           If handled = steps.Length Then Throw New InvalidOperationException("Unexpected window: " & window.Text)
-                                           handled += 1
-                                           steps(handled - 1)(window)
+                                           Dim index As Integer = seen.Count - before - 1
+                                           If index = steps.Length Then Throw New InvalidOperationException("Unexpected window: " & window.Text)
+                                           steps(index)(window)
                                        Catch ex As Exception
                                            failure = ex
                                            For Each opened In seen.Skip(before).Reverse().ToList()
@@ -41,7 +40,7 @@ Public Class MainFormTests
             click()
         End Using
         If failure IsNot Nothing Then Throw failure
-        Return handled
+        Return seen.Count - before
     End Function
 
     Private Shared Function AllControls(parent As Control) As IEnumerable(Of Control)
