@@ -1,6 +1,6 @@
 Public Class MainForm
 
-    ' Read Form: Find and Replace in readwrte.vb
+    ' Read Form: Find and Replace in readwrite.vb
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
